@@ -1,0 +1,163 @@
+namespace ZIP_ACTIVEX
+{
+	using System;
+	using System.Collections;
+	using System.Runtime.InteropServices;
+	using System.Runtime.InteropServices.ComTypes;
+	using System.Threading;
+
+	internal sealed partial class __cZip_EventProvider : __cZip_Event, IDisposable
+	{
+		private IConnectionPointContainer m_ConnectionPointContainer;
+		
+		private ArrayList m_aEventSinkHelpers;
+		
+		private IConnectionPoint m_ConnectionPoint;
+
+		private void Init()
+		{
+			IConnectionPoint connectionPoint = null;
+			Guid eventsGuid = new Guid(new byte[] { 81, 46, 51, 136, 100, 250, 212, 77, 185, 244, 7, 41, 2, 99, 74, 236 });
+			m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
+			m_ConnectionPoint = connectionPoint;
+			m_aEventSinkHelpers = new ArrayList();
+		}
+
+		public event __cZip_CancelEventHandler Cancel
+		{
+			add
+			{
+				Monitor.Enter(this);
+				try
+				{
+					if (m_ConnectionPoint == null)
+					{
+						Init();
+					}
+					__cZip_SinkHelper sinkHelper = new __cZip_SinkHelper();
+					int cookie = 0;
+					m_ConnectionPoint.Advise(sinkHelper, out cookie);
+					sinkHelper.m_dwCookie = cookie;
+					sinkHelper.m_CancelDelegate = value;
+					m_aEventSinkHelpers.Add(sinkHelper);
+				}
+				finally
+				{
+					Monitor.Exit(this);
+				}
+			}
+			remove
+			{
+				Monitor.Enter(this);
+				try
+				{
+					if (m_aEventSinkHelpers != null)
+					{
+						int count = m_aEventSinkHelpers.Count;
+						int index = 0;
+						if (0 < count)
+						{
+							do
+							{
+								__cZip_SinkHelper sinkHelper = (__cZip_SinkHelper)m_aEventSinkHelpers[index];
+								if (sinkHelper.m_CancelDelegate != null && sinkHelper.m_CancelDelegate.Equals(value))
+								{
+									m_aEventSinkHelpers.RemoveAt(index);
+									m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+									if (count > 1)
+									{
+										break;
+									}
+									Marshal.ReleaseComObject(m_ConnectionPoint);
+									m_ConnectionPoint = null;
+									m_aEventSinkHelpers = null;
+									break;
+								}
+								index++;
+							}
+							while (index < count);
+						}
+					}
+				}
+				finally
+				{
+					Monitor.Exit(this);
+				}
+			}
+		}
+
+		public event __cZip_ZipProgressEventHandler ZipProgress
+		{
+			add
+			{
+				Monitor.Enter(this);
+				try
+				{
+					if (m_ConnectionPoint == null)
+					{
+						Init();
+					}
+					__cZip_SinkHelper sinkHelper = new __cZip_SinkHelper();
+					int cookie = 0;
+					m_ConnectionPoint.Advise(sinkHelper, out cookie);
+					sinkHelper.m_dwCookie = cookie;
+					sinkHelper.m_ZipProgressDelegate = value;
+					m_aEventSinkHelpers.Add(sinkHelper);
+				}
+				finally
+				{
+					Monitor.Exit(this);
+				}
+			}
+			remove
+			{
+				Monitor.Enter(this);
+				try
+				{
+					if (m_aEventSinkHelpers != null)
+					{
+						int count = m_aEventSinkHelpers.Count;
+						int index = 0;
+						if (0 < count)
+						{
+							do
+							{
+								__cZip_SinkHelper sinkHelper = (__cZip_SinkHelper)m_aEventSinkHelpers[index];
+								if (sinkHelper.m_ZipProgressDelegate != null && sinkHelper.m_ZipProgressDelegate.Equals(value))
+								{
+									m_aEventSinkHelpers.RemoveAt(index);
+									m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+									if (count > 1)
+									{
+										break;
+									}
+									Marshal.ReleaseComObject(m_ConnectionPoint);
+									m_ConnectionPoint = null;
+									m_aEventSinkHelpers = null;
+									break;
+								}
+								index++;
+							}
+							while (index < count);
+						}
+					}
+				}
+				finally
+				{
+					Monitor.Exit(this);
+				}
+			}
+		}
+
+		public __cZip_EventProvider(object eventSource)
+		{
+			m_ConnectionPointContainer = (IConnectionPointContainer)eventSource;
+		}
+
+		public void Dispose()
+		{
+			Finalize();
+			GC.SuppressFinalize(this);
+		}
+	}
+}

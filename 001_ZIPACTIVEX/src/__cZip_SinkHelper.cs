@@ -1,0 +1,39 @@
+namespace ZIP_ACTIVEX
+{
+	using System.Runtime.InteropServices;
+
+	[TypeLibType(TypeLibTypeFlags.FHidden), ClassInterface(ClassInterfaceType.None)]
+	public sealed class __cZip_SinkHelper : __cZip
+	{
+		public __cZip_CancelEventHandler m_CancelDelegate;
+		
+		public __cZip_ZipProgressEventHandler m_ZipProgressDelegate;
+		
+		public int m_dwCookie;
+
+		public void Cancel(string sMsg, ref bool bCancel)
+		{
+			if (m_CancelDelegate != null)
+			{
+				m_CancelDelegate(sMsg, ref bCancel);
+				return;
+			}
+		}
+
+		public void ZipProgress(string sMessage)
+		{
+			if (m_ZipProgressDelegate != null)
+			{
+				m_ZipProgressDelegate(sMessage);
+				return;
+			}
+		}
+
+		internal __cZip_SinkHelper()
+		{
+			m_dwCookie = 0;
+			m_CancelDelegate = null;
+			m_ZipProgressDelegate = null;
+		}
+	}
+}
