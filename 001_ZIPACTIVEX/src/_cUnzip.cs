@@ -25,5 +25,14 @@ namespace ZIP_ACTIVEX
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(1610809366)]
 		int DeInit();
+
+		[DispId(1745027072)]
+		string ZipFileName { [return: MarshalAs(UnmanagedType.BStr)] get; [param: In, MarshalAs(UnmanagedType.BStr)] set; }
+
+		[DispId(1745027073)]
+		string ExtractDir { [return: MarshalAs(UnmanagedType.BStr)] get; [param: In, MarshalAs(UnmanagedType.BStr)] set; }
+
+		[DispId(1745027074)]
+		bool HonorDirectories { get; [param: In] set; }
 	}
 }

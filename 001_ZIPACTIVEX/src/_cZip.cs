@@ -32,5 +32,38 @@ namespace ZIP_ACTIVEX
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		[DispId(1610809374)]
 		int DeInit();
+
+		[DispId(1745027072)]
+		string DestinationZipFile { [return: MarshalAs(UnmanagedType.BStr)] get; [param: In, MarshalAs(UnmanagedType.BStr)] set; }
+
+		[DispId(1745027073)]
+		bool AddTextComment { get; [param: In] set; }
+
+		[DispId(1745027074)]
+		string ZipComment { [return: MarshalAs(UnmanagedType.BStr)] get; [param: In, MarshalAs(UnmanagedType.BStr)] set; }
+
+		[DispId(1745027075)]
+		bool Encrypt { get; [param: In] set; }
+
+		[DispId(1745027076)]
+		string ZipPassword { [return: MarshalAs(UnmanagedType.BStr)] get; [param: In, MarshalAs(UnmanagedType.BStr)] set; }
+
+		[DispId(1745027077)]
+		string BasePath { [return: MarshalAs(UnmanagedType.BStr)] get; [param: In, MarshalAs(UnmanagedType.BStr)] set; }
+
+		[DispId(1745027078)]
+		bool IncludeSystemHiddenFiles { get; [param: In] set; }
+
+		[DispId(1745027079)]
+		bool StoreFolders { get; [param: In] set; }
+
+		[DispId(1745027080)]
+		bool RecurseDirs { get; [param: In] set; }
+
+		[DispId(1745027081)]
+		bool Success { get; }
+
+		[DispId(1745027082)]
+		int FilesZipCount { get; }
 	}
 }

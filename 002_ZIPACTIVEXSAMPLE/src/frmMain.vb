@@ -52,21 +52,21 @@ Friend Class frmMain
         If dlgFilesOpen.ShowDialog() = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
         If Err.Number = 2 Then Exit Sub
         If Err.Number Then MsgBox("Error " & VB6.Format(Err.Number) & " selecting files." & vbCrLf & Err.Description) : Exit Sub
-        sTemp = Split(dlgFilesOpen.FileName, vbNullChar)
+        sTemp = dlgFilesOpen.FileNames
         List1.Items.Clear()
-        ' A single element is one full path split at its last backslash: "C:\data\a.txt" gives
-        ' base "C:\data" and item "a.txt". Otherwise the first element is the folder and the rest
-        ' are names: "C:\data", "a.txt", "b.txt" gives base "C:\data" and items "a.txt", "b.txt".
+        ' A single element is one full path split into its folder and name: "C:\data\a.txt" gives
+        ' base "C:\data" and item "a.txt". Otherwise every element is a full path in one folder:
+        ' "C:\data\a.txt", "C:\data\b.txt" gives base "C:\data" and items "a.txt", "b.txt".
         If UBound(sTemp) = LBound(sTemp) Then
-            sBaseFolder = Mid(dlgFilesOpen.FileName, 1, InStrRev(dlgFilesOpen.FileName, "\") - 1)
+            sBaseFolder = System.IO.Path.GetDirectoryName(dlgFilesOpen.FileName)
             txtBaseFolder.Text = sBaseFolder
-            Call List1.Items.Add(Mid(dlgFilesOpen.FileName, InStrRev(dlgFilesOpen.FileName, "\") + 1))
+            Call List1.Items.Add(System.IO.Path.GetFileName(dlgFilesOpen.FileName))
         Else
-            sBaseFolder = sTemp(LBound(sTemp))
+            sBaseFolder = System.IO.Path.GetDirectoryName(sTemp(LBound(sTemp)))
             txtBaseFolder.Text = sBaseFolder
             If Microsoft.VisualBasic.Right(sBaseFolder, 1) <> "\" Then sBaseFolder = sBaseFolder & "\"
-            For i = LBound(sTemp) + 1 To UBound(sTemp)
-                Call List1.Items.Add(sTemp(i))
+            For i = LBound(sTemp) To UBound(sTemp)
+                Call List1.Items.Add(System.IO.Path.GetFileName(sTemp(i)))
             Next
         End If
 

@@ -1,0 +1,30 @@
+namespace ZIP_ACTIVEX
+{
+	using System.Runtime.InteropServices;
+	using System.Threading;
+
+	internal sealed partial class __cUnzip_EventProvider
+	{
+		public void Finalize()
+		{
+			Monitor.Enter(this);
+			try
+			{
+				if (m_ConnectionPoint != null)
+				{
+					foreach (__cUnzip_SinkHelper sinkHelper in m_aEventSinkHelpers)
+					{
+						m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+					}
+					Marshal.ReleaseComObject(m_ConnectionPoint);
+					m_ConnectionPoint = null;
+					m_aEventSinkHelpers = null;
+				}
+			}
+			finally
+			{
+				Monitor.Exit(this);
+			}
+		}
+	}
+}
