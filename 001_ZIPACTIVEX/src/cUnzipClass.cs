@@ -35,6 +35,7 @@ namespace ZIP_ACTIVEX
 			try
 			{
 				int count = 0;
+				string extractDir = cZipClass.FullPath(ExtractDir);
 				using (ZipFile zipFile = new ZipFile(cZipClass.FullPath(ZipFileName)))
 				{
 					foreach (ZipEntry entry in zipFile)
@@ -43,7 +44,7 @@ namespace ZIP_ACTIVEX
 						{
 							throw new OperationCanceledException("Extracting cancelled.");
 						}
-						string target = Path.Combine(cZipClass.FullPath(ExtractDir), HonorDirectories ? entry.Name : Path.GetFileName(entry.Name));
+						string target = Path.Combine(extractDir, HonorDirectories ? entry.Name : Path.GetFileName(entry.Name));
 						if (entry.IsDirectory)
 						{
 							Directory.CreateDirectory(target);
