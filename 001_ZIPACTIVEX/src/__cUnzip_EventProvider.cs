@@ -16,10 +16,8 @@ namespace ZIP_ACTIVEX
 
 		private void Init()
 		{
-			IConnectionPoint connectionPoint = null;
-			Guid eventsGuid = new Guid(new byte[] { 120, 146, 181, 181, 19, 59, 56, 67, 188, 239, 248, 143, 167, 150, 48, 226 });
-			m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
-			m_ConnectionPoint = connectionPoint;
+			Guid eventsGuid = typeof(__cUnzip).GUID;
+			m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out m_ConnectionPoint);
 			m_aEventSinkHelpers = new ArrayList();
 		}
 
@@ -35,9 +33,7 @@ namespace ZIP_ACTIVEX
 						Init();
 					}
 					__cUnzip_SinkHelper sinkHelper = new __cUnzip_SinkHelper();
-					int cookie = 0;
-					m_ConnectionPoint.Advise(sinkHelper, out cookie);
-					sinkHelper.m_dwCookie = cookie;
+					m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 					sinkHelper.m_CancelDelegate = value;
 					m_aEventSinkHelpers.Add(sinkHelper);
 				}
@@ -98,9 +94,7 @@ namespace ZIP_ACTIVEX
 						Init();
 					}
 					__cUnzip_SinkHelper sinkHelper = new __cUnzip_SinkHelper();
-					int cookie = 0;
-					m_ConnectionPoint.Advise(sinkHelper, out cookie);
-					sinkHelper.m_dwCookie = cookie;
+					m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 					sinkHelper.m_ZipProgressDelegate = value;
 					m_aEventSinkHelpers.Add(sinkHelper);
 				}

@@ -16,7 +16,6 @@ namespace ZIP_ACTIVEX
 			if (m_CancelDelegate != null)
 			{
 				m_CancelDelegate(sMsg, ref bCancel);
-				return;
 			}
 		}
 
@@ -25,7 +24,6 @@ namespace ZIP_ACTIVEX
 			if (m_ZipProgressDelegate != null)
 			{
 				m_ZipProgressDelegate(sMessage);
-				return;
 			}
 		}
 

@@ -16,10 +16,8 @@ namespace ZIP_ACTIVEX
 
 		private void Init()
 		{
-			IConnectionPoint connectionPoint = null;
-			Guid eventsGuid = new Guid(new byte[] { 81, 46, 51, 136, 100, 250, 212, 77, 185, 244, 7, 41, 2, 99, 74, 236 });
-			m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
-			m_ConnectionPoint = connectionPoint;
+			Guid eventsGuid = typeof(__cZip).GUID;
+			m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out m_ConnectionPoint);
 			m_aEventSinkHelpers = new ArrayList();
 		}
 
@@ -35,9 +33,7 @@ namespace ZIP_ACTIVEX
 						Init();
 					}
 					__cZip_SinkHelper sinkHelper = new __cZip_SinkHelper();
-					int cookie = 0;
-					m_ConnectionPoint.Advise(sinkHelper, out cookie);
-					sinkHelper.m_dwCookie = cookie;
+					m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 					sinkHelper.m_CancelDelegate = value;
 					m_aEventSinkHelpers.Add(sinkHelper);
 				}
@@ -98,9 +94,7 @@ namespace ZIP_ACTIVEX
 						Init();
 					}
 					__cZip_SinkHelper sinkHelper = new __cZip_SinkHelper();
-					int cookie = 0;
-					m_ConnectionPoint.Advise(sinkHelper, out cookie);
-					sinkHelper.m_dwCookie = cookie;
+					m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
 					sinkHelper.m_ZipProgressDelegate = value;
 					m_aEventSinkHelpers.Add(sinkHelper);
 				}
